@@ -71,7 +71,7 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control5() As ListItem
             Dim item As ListItem = New ListItem()
-            item.Value = ""
+            item.Value = "0"
             item.Text = "Select"
             Return item
         End Function

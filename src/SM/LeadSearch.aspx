@@ -34,7 +34,7 @@
                             <p>
                                 <asp:DropDownList CssClass="NewText Mandatoryinpage" AutoPostBack="True" name="cmbEnqFr" size="1"
                                     ID="cmbEnqFr" runat="server" Style="padding: 5px;">
-                                    <asp:ListItem Value="">Select</asp:ListItem>
+                                    <asp:ListItem Value="0">Select</asp:ListItem>
                                     <asp:ListItem Value="P">Self</asp:ListItem>
                                     <asp:ListItem Value="O">Others</asp:ListItem>
                                 </asp:DropDownList>
