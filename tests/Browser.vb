@@ -8,6 +8,7 @@ Public Class Browser
     Private ReadOnly client As New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer()}) With {.BaseAddress = New Uri("http://127.0.0.1:8080/")}
     Public Property Page As String
     Public Property Url As Uri
+    Public Property Status As HttpStatusCode
 
     Public Shared Function SignedIn(ByVal hospital As String) As Browser
         Dim browser As New Browser()
@@ -25,6 +26,7 @@ Public Class Browser
 
     Private Sub Keep(ByVal response As HttpResponseMessage)
         Url = response.RequestMessage.RequestUri
+        Status = response.StatusCode
         Page = response.Content.ReadAsStringAsync().Result
     End Sub
 

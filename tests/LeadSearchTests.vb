@@ -97,4 +97,16 @@ Public Class LeadSearchTests
         Assert.DoesNotContain(">C1<", user.Page)
         Assert.Equal("", user.Box("txtPatientID") & user.Box("txtPatientName") & user.Box("txtLeaddate"))
     End Sub
+
+    <Fact>
+    Public Sub ScriptsAndStylesheetOfThePageHeadAreServed()
+        Dim user = Browser.SignedIn(NewHospital())
+        Dim head = user.Page.Substring(0, user.Page.IndexOf("</head>"))
+        Dim assets = System.Text.RegularExpressions.Regex.Matches(head, "(?:src|href)=""\.\./([^""]+)""")
+        Assert.Equal(4, assets.Count)
+        For Each asset As System.Text.RegularExpressions.Match In assets
+            user.Open(asset.Groups(1).Value)
+            Assert.Equal(Net.HttpStatusCode.OK, user.Status)
+        Next
+    End Sub
 End Class

@@ -6,6 +6,10 @@
 <%@ Import Namespace="System.Web.UI.WebControls" %>
 <html>
 <head>
+    <link rel="stylesheet" type="text/css" href="../node_modules/jquery-ui/dist/themes/base/jquery-ui.min.css" />
+    <script type="text/javascript" src="../node_modules/jquery/dist/jquery.min.js"></script>
+    <script type="text/javascript" src="../node_modules/jquery-ui/dist/jquery-ui.min.js"></script>
+    <script type="text/javascript" src="../Scripts/LeadSearch.js"></script>
     <style type="text/css">
         body
         {
