@@ -38,6 +38,7 @@ Public Class LeadSearch
     End Sub
 
     Protected Sub btnPatientSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPatientSearch.Click
+        grdPatients.PageIndex = 0
         SearchLead()
     End Sub
 
@@ -65,8 +66,8 @@ Public Class LeadSearch
             End If
 
 
-            If txtPatientName.Value <> "" Then
-                strCriteria &= " and  lower(trim(MKLEAD.LDC_PTNAME)) like '%" & txtPatientName.Value.ToLower.Replace("'", "''") & "%'"
+            If txtPatientName.Value.Trim <> "" Then
+                strCriteria &= " and  lower(trim(MKLEAD.LDC_PTNAME)) like '%" & txtPatientName.Value.Trim.ToLower.Replace("'", "''") & "%'"
             End If
 
             If txtLeaddate.Value <> "" Then

@@ -72,7 +72,7 @@ Public Class LeadSearchTests
     End Sub
 
     <Fact>
-    Public Sub PagesHoldHidHeightRows()
+    Public Sub PagesHoldHidHeightRowsAndANewSearchOpensOnTheFirst()
         Dim hospital = NewHospital()
         For Each leadNo In {"L1", "L2", "L3"}
             AddLead(hospital, leadNo, Day, "P", "P1", Nothing, "Paged Lead")
@@ -84,6 +84,9 @@ Public Class LeadSearchTests
         user.PostBack(New Dictionary(Of String, String) From {{"__EVENTTARGET", "grdPatients"}, {"__EVENTARGUMENT", "Page$2"}, {"hidHeight", "2"}}, name:="paged")
         Assert.Contains(">L3<", user.Grid())
         Assert.DoesNotContain(">L1<", user.Grid())
+        user.Search(leadDate:="10/03/2026", height:="2")
+        Assert.Contains(">L1<", user.Grid())
+        Assert.DoesNotContain(">L3<", user.Grid())
     End Sub
 
     <Fact>
