@@ -11,11 +11,10 @@ Public Class LeadSearch
     Dim _genFun As New GenFunction
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim ErrResult As New GenFunction
-        ErrResult.CheckSession()
+        _genFun.CheckSession()
         ' Retrieve must return at least one row, or indexing fails.
         _HospitalDto = _HospitalBll.Retrieve(_Criteria)(0)
-        decimalCount = Val(_HospitalDto.HospitalDecimal)
+        decimalCount = _HospitalDto.HospitalDecimal
         If IsPostBack = False Then
             txtPatientID.Focus()
         End If
@@ -34,7 +33,7 @@ Public Class LeadSearch
         ' Each call needs its own key, because a second script registered under the same key in
         ' one postback would be skipped; the timestamp plus a random suffix keeps the two calls in
         ' the no-criteria branch apart.
-        ScriptManager.RegisterClientScriptBlock(Me, Me.[GetType](), (DateTime.Now.ToString("yyyyMMddHHmmss") + CStr(Rnd(1500))), Script, True)
+        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), (DateTime.Now.ToString("yyyyMMddHHmmss") + CStr(Rnd(1500))), Script, True)
     End Sub
 
     Protected Sub btnPatientSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPatientSearch.Click
@@ -84,7 +83,7 @@ Public Class LeadSearch
                 End If
             End If
 
-            Dim LeadDT As DataTable = New LeadManagementBLL().LeadeSearch(strCriteria)
+            Dim LeadDT As DataTable = Leadmang.LeadeSearch(strCriteria)
 
             If LeadDT.Rows.Count > 0 Then
                 ' A value of 1 or less, or a non-number, leaves the grid's page size as it is.
