@@ -475,7 +475,6 @@ Namespace ASP
         Private Sub __BuildControl__control12(ByVal __ctrl As DataControlFieldCollection)
             Dim serialField As TemplateField = __BuildControl__control13()
             __ctrl.Add(serialField)
-            Dim userField As BoundField
             Dim leadDateField As BoundField = __BuildControl__control16()
             __ctrl.Add(leadDateField)
             Dim leadNoField As BoundField = __BuildControl__control17()
@@ -492,7 +491,7 @@ Namespace ASP
             __ctrl.Add(titleField)
             Dim descriptionField As BoundField = __BuildControl__control29()
             __ctrl.Add(descriptionField)
-            userField = __BuildControl__control30()
+            Dim userField As BoundField = __BuildControl__control30()
             __ctrl.Add(userField)
         End Sub
 
